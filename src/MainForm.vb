@@ -3,6 +3,9 @@ Imports System.Drawing.Printing
 
 Public Class MainForm
 
+    Friend vaccineCollection As New Collection
+    Friend current As Integer
+
     Public Sub DisplayData()
         lstVaccinations.Items.Clear()
         For i As Integer = 1 To vaccineCollection.Count
@@ -30,11 +33,12 @@ Public Class MainForm
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         Try
             ' The list index starts at 0 and the collection is read from 1, so list entry 0 is
-            ' item 1. Any failure here shows the message below.
+            ' item 1. With nothing to remove, Remove fails and the message below is shown.
             vaccineCollection.Remove(current + 1)
             current = 0
             DisplayData()
-            lstVaccinations.SelectedIndex = current
+            ' An emptied list has no entry 0 to select: -1 selects nothing.
+            lstVaccinations.SelectedIndex = Math.Min(current, lstVaccinations.Items.Count - 1)
         Catch
             MessageBox.Show("Error. Nothing to remove.")
         End Try
