@@ -22,6 +22,7 @@ Public Class MainForm
         ' current is 2.
         current = vaccineCollection.Count - 1
         Dim addVac As New AddVaccineForm(newVaccination)
+        addVac.ShowDialog()
 
     End Sub
 
