@@ -16,7 +16,7 @@ Public MustInherit Class FormTest
         form.Show()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()
         Environment.CurrentDirectory = startFolder
         Directory.Delete(folder, True)
