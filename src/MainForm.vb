@@ -5,6 +5,10 @@ Public Class MainForm
 
     Friend vaccineCollection As New Collection
     Friend current As Integer
+    ' Records that a save has already appended to PetVaccines.txt.
+    Private savedVaccinations As New Collections.Generic.List(Of VaccinationClass)
+    ' Lines of PetVaccines.txt that earlier pages of this printout have printed.
+    Private printedLines As Integer
 
     Public Sub DisplayData()
         lstVaccinations.Items.Clear()
@@ -56,24 +60,29 @@ Public Class MainForm
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
         Try
-            ' Each save appends the whole list after whatever the file already holds.
+            ' Each save appends the records that no earlier save wrote after whatever the file
+            ' already holds.
             Dim objWrite As StreamWriter = File.AppendText("PetVaccines.txt")
             For i As Integer = 1 To vaccineCollection.Count
-                objWrite.WriteLine(vaccineCollection(i).Name & "   |   " & vaccineCollection(i).Vaccine & " vaccine   |   Administered: " & vaccineCollection(i).DateGiven & "   |   By: " & vaccineCollection(i).Vet)
-                objWrite.WriteLine()
+                If Not savedVaccinations.Contains(vaccineCollection(i)) Then
+                    objWrite.WriteLine(vaccineCollection(i).Name & "   |   " & vaccineCollection(i).Vaccine & " vaccine   |   Administered: " & vaccineCollection(i).DateGiven & "   |   By: " & vaccineCollection(i).Vet)
+                    objWrite.WriteLine()
+                    savedVaccinations.Add(vaccineCollection(i))
+                End If
             Next
             objWrite.Close()
             If MessageBox.Show("Success! Your record has been saved as:" & vbNewLine & "   " & vbNewLine & "PetVaccines.txt" & vbNewLine & vbNewLine & "Would you like to view it now?", "Saved", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Process.Start("Notepad.Exe", "PetVaccines.txt")
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Error. " & ex.Message)
         End Try
 
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
 
+        printedLines = 0
         pdPrint.Print()
 
     End Sub
@@ -81,17 +90,27 @@ Public Class MainForm
     Private Sub pdPrint_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdPrint.PrintPage
 
         Dim xLoc As Integer = 10
-        Dim yLoc As Integer = 50
+        Dim yLoc As Single = 50
+        Dim printFont As New Font("Courier New", 12, FontStyle.Regular)
 
         Try
             ' Printing reads the saved file rather than the list, so entries added since the last
             ' save are not printed.
             Dim rStream As StreamReader = File.OpenText("PetVaccines.txt")
+            For skipped As Integer = 1 To printedLines
+                rStream.ReadLine()
+            Next
 
             While rStream.Peek <> -1
-                e.Graphics.DrawString(rStream.ReadLine(), New Font("Courier New", 12, FontStyle.Regular), Brushes.Black, xLoc, yLoc)
-                ' Lines are drawn 14 units apart from y = 50, so the third line lands at 78.
-                yLoc = yLoc + 14
+                ' A line that would pass the bottom margin starts the next page.
+                If yLoc + printFont.GetHeight(e.Graphics) > e.MarginBounds.Bottom Then
+                    e.HasMorePages = True
+                    Exit While
+                End If
+                e.Graphics.DrawString(rStream.ReadLine(), printFont, Brushes.Black, xLoc, yLoc)
+                printedLines = printedLines + 1
+                ' Lines are drawn one font height apart from y = 50.
+                yLoc = yLoc + printFont.GetHeight(e.Graphics)
             End While
 
             rStream.Close()
