@@ -30,7 +30,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub lstNames_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVaccinations.SelectedIndexChanged
+    Private Sub lstVaccinations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstVaccinations.SelectedIndexChanged
         ' Becomes -1 when nothing is selected.
         current = lstVaccinations.SelectedIndex
     End Sub
